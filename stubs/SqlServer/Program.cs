@@ -21,7 +21,7 @@ namespace SqlServerStandIn
 
     static class Program
     {
-        static int Main(string[] args)
+        static void Main(string[] args)
         {
             var db = new SqliteConnection("Data Source=:memory:");
             db.Open();
