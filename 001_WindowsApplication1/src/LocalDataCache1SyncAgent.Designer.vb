@@ -46,7 +46,7 @@ Public Class LocalDataCache1SyncAgent
         Private Sub InitializeTableOptions()
             Me.TableName = "Region"
             Me.SyncDirection = Microsoft.Synchronization.Data.SyncDirection.Snapshot
-            Me.CreationOption = Microsoft.Synchronization.Data.TableCreationOption.UploadExistingOrCreateNewTable
+            Me.CreationOption = Microsoft.Synchronization.Data.TableCreationOption.DropExistingOrCreateNewTable
         End Sub
     End Class
 End Class

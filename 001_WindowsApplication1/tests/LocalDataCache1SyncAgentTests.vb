@@ -88,21 +88,16 @@ Public Class LocalDataCache1SyncAgentTests
     End Sub
 
     <Fact>
-    Public Sub AClientTableThatExistsBeforeTheFirstSyncHasItsRowsUploadedOnce()
-        Dim held As Integer = NewRegionID(), uploaded As Integer = NewRegionID()
-        OnServer("INSERT INTO Region (RegionID, RegionDescription) VALUES (@p0, @p1)", held, "On the server")
-        OnClient("CREATE TABLE Region (RegionID int, RegionDescription nchar(50))")
-        OnClient("INSERT INTO Region VALUES (@p0, 'From the client'), (@p1, 'Refused')", uploaded, held)
+    Public Sub AClientTableThatExistsBeforeTheFirstSyncIsDroppedAndCreatedAgain()
+        Dim clientOnly As Integer = NewRegionID()
+        OnClient("CREATE TABLE Region (RegionID int, RegionDescription nchar(50), Note text)")
+        OnClient("INSERT INTO Region VALUES (@p0, 'Only on the client', 'kept')", clientOnly)
 
         Dim statistics As Microsoft.Synchronization.SyncStatistics = agent.Synchronize()
 
-        Assert.Equal(1, statistics.TotalChangesUploaded)
-        Assert.Equal(1, statistics.UploadChangesFailed)
-        Assert.Equal("From the client", OnServer("SELECT RegionDescription FROM Region WHERE RegionID = @p0", uploaded).Rows(0)(0).ToString().Trim())
-        Assert.Equal("On the server", OnServer("SELECT RegionDescription FROM Region WHERE RegionID = @p0", held).Rows(0)(0).ToString().Trim())
-        AssertClientHoldsTheServerRows()
-        OnClient("INSERT INTO Region VALUES (@p0, 'Only on the client')", NewRegionID())
-        Assert.Equal(0, agent.Synchronize().TotalChangesUploaded)
+        Assert.Equal(0, statistics.TotalChangesUploaded)
+        Assert.Equal(0, OnServer("SELECT * FROM Region WHERE RegionID = @p0", clientOnly).Rows.Count)
+        Assert.False(OnClient("SELECT * FROM Region").Columns.Contains("Note"))
         AssertClientHoldsTheServerRows()
     End Sub
 

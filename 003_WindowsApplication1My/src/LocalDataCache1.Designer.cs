@@ -192,7 +192,7 @@ namespace WindowsApplication1 {
             private void InitializeTableOptions() {
                 this.TableName = "Region";
                 this.SyncDirection = Microsoft.Synchronization.Data.SyncDirection.Snapshot;
-                this.CreationOption = Microsoft.Synchronization.Data.TableCreationOption.UploadExistingOrCreateNewTable;
+                this.CreationOption = Microsoft.Synchronization.Data.TableCreationOption.DropExistingOrCreateNewTable;
             }
         }
     }

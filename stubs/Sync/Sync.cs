@@ -1,7 +1,7 @@
 // Stand-in for the synchronization library that WindowsApplication1's local data cache derives from
 // (namespaces Microsoft.Synchronization...), which no registry serves here. It holds only the members that
 // the project's code and its start call. Synchronize does the work that the code's names and comments
-// describe, for the one direction (Snapshot) and creation option (UploadExistingOrCreateNewTable) that the
+// describe, for the one direction (Snapshot) and creation option (DropExistingOrCreateNewTable) that the
 // code uses. SQL Server Compact can't be had here either: the client database is kept as a SQLite file.
 using System;
 using System.Collections.ObjectModel;
@@ -28,9 +28,9 @@ namespace Microsoft.Synchronization
 
         /// <summary>
         /// Runs one synchronization of every configured table: each is paired with the server adapter of the
-        /// same name; a client table that exists but was never synchronized first has its rows uploaded
-        /// through the adapter's InsertCommand; then the server's rows replace the client table's rows (a
-        /// snapshot), the table being created when missing, and the new anchor is kept with them.
+        /// same name; the server's rows replace the client table's rows (a snapshot), the table being created
+        /// when missing, or dropped and created again when it was never synchronized, and the new anchor is
+        /// kept with them.
         /// </summary>
         public SyncStatistics Synchronize()
         {
@@ -47,17 +47,9 @@ namespace Microsoft.Synchronization
                     {
                         SyncAdapter adapter = RemoteProvider.SyncAdapters.FirstOrDefault(a => a.TableName == table.TableName);
                         if (adapter == null) throw new InvalidOperationException("No SyncAdapter has the TableName '" + table.TableName + "'.");
-                        bool exists = LocalProvider.TableExists(client, table.TableName);
-                        if (exists && LocalProvider.ReceivedAnchor(client, table.TableName) == null)
-                        {
-                            foreach (DataRow row in LocalProvider.Rows(client, table.TableName).Rows)
-                            {
-                                if (RemoteProvider.ApplyInsert(adapter, row)) statistics.TotalChangesUploaded++;
-                                else statistics.UploadChangesFailed++;
-                            }
-                        }
+                        bool create = !LocalProvider.TableExists(client, table.TableName) || LocalProvider.ReceivedAnchor(client, table.TableName) == null;
                         using (IDataReader rows = RemoteProvider.Prepare(adapter.SelectIncrementalInsertsCommand).ExecuteReader())
-                            statistics.TotalChangesDownloaded += LocalProvider.ApplySnapshot(client, table.TableName, rows, !exists, anchor);
+                            statistics.TotalChangesDownloaded += LocalProvider.ApplySnapshot(client, table.TableName, rows, create, anchor);
                     }
                 }
             }
@@ -83,7 +75,7 @@ namespace Microsoft.Synchronization.Data
 {
     public enum SyncDirection { Snapshot }
 
-    public enum TableCreationOption { UploadExistingOrCreateNewTable }
+    public enum TableCreationOption { DropExistingOrCreateNewTable }
 
     public class SyncGroup
     {
@@ -147,35 +139,6 @@ namespace Microsoft.Synchronization.Data.Server
             Prepare(SelectNewAnchorCommand).ExecuteNonQuery();
             return ((IDataParameter)SelectNewAnchorCommand.Parameters["@sync_new_received_anchor"]).Value;
         }
-
-        /// <summary>
-        /// Inserts a client row on the server, the command's parameters bound to the columns of the same
-        /// name. False when the server refuses the row or its @sync_row_count says no row was applied.
-        /// </summary>
-        internal bool ApplyInsert(SyncAdapter adapter, DataRow row)
-        {
-            IDbCommand command = Prepare(adapter.InsertCommand);
-            foreach (IDataParameter parameter in command.Parameters)
-            {
-                string column = parameter.ParameterName.TrimStart('@');
-                if (parameter.Direction == ParameterDirection.Input)
-                    parameter.Value = row.Table.Columns.Contains(column) ? row[column] : DBNull.Value;
-            }
-            try
-            {
-                int applied = command.ExecuteNonQuery();
-                if (command.Parameters.Contains("@sync_row_count"))
-                {
-                    object rowCount = ((IDataParameter)command.Parameters["@sync_row_count"]).Value;
-                    applied = rowCount is DBNull ? 0 : Convert.ToInt32(rowCount);
-                }
-                return applied > 0;
-            }
-            catch (DbException)
-            {
-                return false;
-            }
-        }
     }
 }
 
@@ -216,16 +179,9 @@ namespace Microsoft.Synchronization.Data.SqlServerCe
             return Command(connection, "SELECT received_anchor FROM " + Anchors + " WHERE table_name = @p0", table).ExecuteScalar();
         }
 
-        internal DataTable Rows(SqliteConnection connection, string table)
-        {
-            var rows = new DataTable();
-            using (SqliteDataReader reader = Command(connection, "SELECT * FROM " + Quote(table)).ExecuteReader())
-                rows.Load(reader);
-            return rows;
-        }
-
         /// <summary>Replaces the table's rows by the server's in one transaction, creating the table from the
-        /// server's columns first when asked, and keeps the anchor; returns the number of rows.</summary>
+        /// server's columns first when asked (dropping a table of that name), and keeps the anchor; returns
+        /// the number of rows.</summary>
         internal int ApplySnapshot(SqliteConnection connection, string table, IDataReader serverRows, bool create, object anchor)
         {
             string[] columns = Enumerable.Range(0, serverRows.FieldCount).Select(i => Quote(serverRows.GetName(i))).ToArray();
@@ -233,7 +189,10 @@ namespace Microsoft.Synchronization.Data.SqlServerCe
             using (SqliteTransaction transaction = connection.BeginTransaction())
             {
                 if (create)
+                {
+                    Command(connection, "DROP TABLE IF EXISTS " + Quote(table)).ExecuteNonQuery();
                     Command(connection, "CREATE TABLE " + Quote(table) + " (" + string.Join(", ", columns.Select((c, i) => c + " " + serverRows.GetDataTypeName(i))) + ")").ExecuteNonQuery();
+                }
                 Command(connection, "DELETE FROM " + Quote(table)).ExecuteNonQuery();
                 string insert = "INSERT INTO " + Quote(table) + " (" + string.Join(", ", columns) + ") VALUES (" + string.Join(", ", columns.Select((c, i) => "@p" + i)) + ")";
                 for (var values = new object[columns.Length]; serverRows.Read(); count++)
