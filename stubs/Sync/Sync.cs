@@ -65,9 +65,9 @@ namespace Microsoft.Synchronization
     {
         public int TotalChangesDownloaded { get; internal set; }
 
-        public int TotalChangesUploaded { get; internal set; }
+        public int TotalChangesUploaded { get; }
 
-        public int UploadChangesFailed { get; internal set; }
+        public int UploadChangesFailed { get; }
     }
 }
 
