@@ -5,7 +5,6 @@ namespace WindowsApplication1.My {
     [System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Never)]
     internal class MyApplication : Microsoft.VisualBasic.ApplicationServices.ApplicationBase {
         public MyApplication() {
-            return;
         }
     }
 }
@@ -16,7 +15,6 @@ namespace WindowsApplication1.My {
         [System.Diagnostics.DebuggerHiddenAttribute()]
         [System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Never)]
         public MyComputer() {
-            return;
         }
     }
 }
@@ -34,8 +32,7 @@ namespace WindowsApplication1.My {
         internal static MyComputer Computer {
             [System.Diagnostics.DebuggerHiddenAttribute()]
             get {
-                MyComputer tmp = m_ComputerObjectProvider.GetInstance;
-                return tmp;
+                return m_ComputerObjectProvider.GetInstance;
             }
         }
 
@@ -43,8 +40,7 @@ namespace WindowsApplication1.My {
         internal static MyApplication Application {
             [System.Diagnostics.DebuggerHiddenAttribute()]
             get {
-                MyApplication tmp = m_AppObjectProvider.GetInstance;
-                return tmp;
+                return m_AppObjectProvider.GetInstance;
             }
         }
 
@@ -52,8 +48,7 @@ namespace WindowsApplication1.My {
         internal static Microsoft.VisualBasic.ApplicationServices.User User {
             [System.Diagnostics.DebuggerHiddenAttribute()]
             get {
-                Microsoft.VisualBasic.ApplicationServices.User tmp = m_UserObjectProvider.GetInstance;
-                return tmp;
+                return m_UserObjectProvider.GetInstance;
             }
         }
 
@@ -61,8 +56,7 @@ namespace WindowsApplication1.My {
         internal static MyWebServices WebServices {
             [System.Diagnostics.DebuggerHiddenAttribute()]
             get {
-                MyWebServices tmp = m_MyWebServicesObjectProvider.GetInstance;
-                return tmp;
+                return m_MyWebServicesObjectProvider.GetInstance;
             }
         }
 
@@ -72,32 +66,27 @@ namespace WindowsApplication1.My {
             [System.Diagnostics.DebuggerHiddenAttribute()]
             [System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Never)]
             public override bool Equals(object o) {
-                bool tmp = base.Equals(System.Runtime.CompilerServices.RuntimeHelpers.GetObjectValue(o));
-                return tmp;
+                return base.Equals(o);
             }
             [System.Diagnostics.DebuggerHiddenAttribute()]
             [System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Never)]
             public override int GetHashCode() {
-                int tmp = base.GetHashCode();
-                return tmp;
+                return base.GetHashCode();
             }
             [System.Diagnostics.DebuggerHiddenAttribute()]
             [System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Never)]
             internal new System.Type GetType() {
-                System.Type tmp = typeof(MyWebServices);
-                return tmp;
+                return typeof(MyWebServices);
             }
             [System.Diagnostics.DebuggerHiddenAttribute()]
             [System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Never)]
             public override string ToString() {
-                string tmp = base.ToString();
-                return tmp;
+                return base.ToString();
             }
             [System.Diagnostics.DebuggerHiddenAttribute()]
             private static T Create__Instance__<T>(T instance) where T: new() {
                 if (instance == null) {
-                    T tmp = new T();
-                    return tmp;
+                    return new T();
                 }
                 else {
                     return instance;
@@ -106,12 +95,10 @@ namespace WindowsApplication1.My {
             [System.Diagnostics.DebuggerHiddenAttribute()]
             private void Dispose__Instance__<T>(ref T instance) {
                 instance = default(T);
-                return;
             }
             [System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Never)]
             [System.Diagnostics.DebuggerHiddenAttribute()]
             public MyWebServices() {
-                return;
             }
         }
 
@@ -122,19 +109,18 @@ namespace WindowsApplication1.My {
             internal T GetInstance {
                 [System.Diagnostics.DebuggerHiddenAttribute()]
                 get {
-                    T tmp = this.m_Context.Value;
-                    if ((tmp == null)) {
-                        tmp = new T();
-                        this.m_Context.Value = tmp;
+                    T value = this.m_Context.Value;
+                    if (value == null) {
+                        value = new T();
+                        this.m_Context.Value = value;
                     }
-                    return tmp;
+                    return value;
                 }
             }
             [System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Never)]
             [System.Diagnostics.DebuggerHiddenAttribute()]
             public ThreadSafeObjectProvider() {
                 this.m_Context = new Microsoft.VisualBasic.MyServices.Internal.ContextValue<T>();
-                return;
             }
         }
     }
@@ -301,7 +287,7 @@ namespace WindowsApplication1.My {
         
         private static MySettings defaultInstance = ((MySettings)(global::System.Configuration.ApplicationSettingsBase.Synchronized(new MySettings())));
 
-public MySettings() {
+        public MySettings() {
         }
 
         public static MySettings Default {
