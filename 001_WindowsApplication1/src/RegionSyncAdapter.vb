@@ -39,9 +39,9 @@ Public Class RegionSyncAdapter
         Me.UpdateCommand.CommandType = System.Data.CommandType.Text
         Me.UpdateCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@RegionDescription", System.Data.SqlDbType.NChar))
         Me.UpdateCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@RegionID", System.Data.SqlDbType.Int))
-        Dim paramsync_row_count As System.Data.SqlClient.SqlParameter = New System.Data.SqlClient.SqlParameter("@sync_row_count", System.Data.SqlDbType.Int)
-        paramsync_row_count.Direction = System.Data.ParameterDirection.Output
-        Me.UpdateCommand.Parameters.Add(paramsync_row_count)
+        paramSyncRowCount = New System.Data.SqlClient.SqlParameter("@sync_row_count", System.Data.SqlDbType.Int)
+        paramSyncRowCount.Direction = System.Data.ParameterDirection.Output
+        Me.UpdateCommand.Parameters.Add(paramSyncRowCount)
         Me.SelectIncrementalInsertsCommand = New System.Data.SqlClient.SqlCommand()
         ' This query has no anchor filter, so every sync returns the whole table. That matches the
         ' snapshot direction set on the client table.

@@ -215,9 +215,9 @@ namespace WindowsApplication1 {
             this.UpdateCommand.CommandType = System.Data.CommandType.Text;
             this.UpdateCommand.Parameters.Add(new System.Data.SqlClient.SqlParameter("@RegionDescription", System.Data.SqlDbType.NChar));
             this.UpdateCommand.Parameters.Add(new System.Data.SqlClient.SqlParameter("@RegionID", System.Data.SqlDbType.Int));
-            System.Data.SqlClient.SqlParameter param2 = new System.Data.SqlClient.SqlParameter("@sync_row_count", System.Data.SqlDbType.Int);
-            param2.Direction = System.Data.ParameterDirection.Output;
-            this.UpdateCommand.Parameters.Add(param2);
+            param = new System.Data.SqlClient.SqlParameter("@sync_row_count", System.Data.SqlDbType.Int);
+            param.Direction = System.Data.ParameterDirection.Output;
+            this.UpdateCommand.Parameters.Add(param);
             this.SelectIncrementalInsertsCommand = new System.Data.SqlClient.SqlCommand();
             this.SelectIncrementalInsertsCommand.CommandText = "SELECT * FROM [Region]";
             this.SelectIncrementalInsertsCommand.CommandType = System.Data.CommandType.Text;
